@@ -62,4 +62,17 @@ Namespace My
             
         End Sub
     End Class
+    
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+    Friend Module MySettingsProperty
+        
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
+        Friend ReadOnly Property Settings() As Global.Abiex.My.MySettings
+            Get
+                Return Global.Abiex.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
