@@ -18,6 +18,7 @@ Public Class FormTests
         Dim file As String = Path.Combine(Folder, "abies.mdb")
         Dim sqlite As New ProcessStartInfo("sqlite3", file & " "".read abies.sql""")
         sqlite.UseShellExecute = False
+        sqlite.WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory
         Process.Start(sqlite).WaitForExit()
         Return file
     End Function
