@@ -9,6 +9,8 @@ Public Class FormTests
     ' The settings read the database's path once per process, so every test uses this one.
     Private Shared ReadOnly Database As String = SampleDatabase()
     Private ReadOnly Ftp As FtpServer
+    ' The nine settings that Export saves; Form1_Load reads them too.
+    Private Shared ReadOnly Settings As String() = {"usuario_mysql", "usuario", "password", "passwordftp", "servidor_mysql", "servidor", "carpetaweb", "nombreies", "email"}
 
     Public Sub New(ByVal ftp As FtpServer)
         Me.Ftp = ftp
@@ -50,7 +52,7 @@ Public Class FormTests
         Assert.Equal(form.version_abiex & " por Marta Lozano", form.Text)
         Assert.Equal(Database, form.ruta_abies.Text)
         Assert.Equal(Path.Combine(Folder, "catalogo.csv"), form.ruta_exportacion.Text)
-        For Each name In {"usuario_mysql", "usuario", "password", "passwordftp", "servidor", "servidor_mysql", "carpetaweb", "nombreies", "email"}
+        For Each name In Settings
             Assert.Equal(Registry.GetValue(Key, name, Nothing), Field(form, name))
         Next
     End Sub
@@ -80,7 +82,7 @@ Public Class FormTests
             IO.File.Delete(file)
         Next
         form.Button2.PerformClick()
-        For Each name In {"usuario_mysql", "usuario", "password", "passwordftp", "servidor_mysql", "servidor", "carpetaweb", "nombreies", "email"}
+        For Each name In Settings
             Assert.Equal(Field(form, name), Registry.GetValue(Key, name, Nothing))
         Next
         Assert.True(form.Button1.Enabled AndAlso form.Button2.Enabled)
