@@ -77,6 +77,7 @@ Public Class Form1
             End If
 
         Catch ex As Exception
+            Throw
         Finally
 
         End Try
@@ -130,8 +131,7 @@ Public Class Form1
 
             If ruta_exportacion.Text <> "" And ruta_abies.Text <> "" And usuario_mysql.Text <> "" And password.Text <> "" And servidor.Text <> "" Then
 
-                ' Any exception inside generar_csv is caught there, so the upload goes ahead with
-                ' whatever the file holds.
+                ' An exception inside generar_csv reaches the Catch below, so nothing is uploaded.
                 Call generar_csv()
                 Dim vfic As System.IO.FileInfo
                 Dim vcarpeta, dirweb As String
@@ -168,12 +168,13 @@ Public Class Form1
 
                 WebBrowser1.Visible = True
                 dirweb = carpetaweb.Text + "csv.php"
-                ' A malformed address makes Uri throw. That is caught below, and Finally
+                ' A malformed address makes Uri throw. That is caught and shown below, and Finally
                 ' re-enables the buttons.
                 WebBrowser1.Navigate(New Uri(dirweb))
 
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox("No se ha podido exportar: " & ex.Message, MsgBoxStyle.Critical, version_abiex)
         Finally
             Button2.Enabled = True
             Button1.Enabled = True

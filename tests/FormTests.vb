@@ -74,24 +74,36 @@ Public Class FormTests
     End Sub
 
     ' Types the MySQL password, clears the saved settings and all output, then presses Export: the
-    ' nine settings must come back in the registry as the fields hold them.
-    Private Sub Export(ByVal form As Abiex.Form1, ByVal password As String)
+    ' nine settings must come back in the registry as the fields hold them. Returns the title of the
+    ' message box that Export showed, closed by a timer, or Nothing when it showed none.
+    Private Function Export(ByVal form As Abiex.Form1, ByVal password As String) As String
         form.password.Text = password
         Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\ABIEX", False)
         For Each file In Directory.GetFiles(Ftp.Folder).Concat({form.ruta_exportacion.Text, Path.Combine(Folder, "servidor.php")})
             IO.File.Delete(file)
         Next
-        form.Button2.PerformClick()
+        Dim title As String = Nothing
+        Using closer As New Timer With {.Interval = 100}
+            AddHandler closer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(open) open IsNot form).ToArray()
+                                            title = box.Text
+                                            box.Close()
+                                        Next
+                                    End Sub
+            closer.Start()
+            form.Button2.PerformClick()
+        End Using
         For Each name In Settings
             Assert.Equal(Field(form, name), Registry.GetValue(Key, name, Nothing))
         Next
         Assert.True(form.Button1.Enabled AndAlso form.Button2.Enabled)
-    End Sub
+        Return title
+    End Function
 
     <Fact>
     Public Sub ExportUploadsServidorPhpAndTheCsvThenOpensTheWebAddress()
         Dim form As Abiex.Form1 = ShowForm()
-        Export(form, "a\b""c$d")
+        Assert.Null(Export(form, "a\b""c$d"))
         Assert.Equal("ftp://127.0.0.1:" & Ftp.Port & "/", form.servidor.Text)
         Assert.Equal("http://localhost/abiex/", form.carpetaweb.Text)
         Dim php As String = Path.Combine(Folder, "servidor.php")
@@ -104,9 +116,28 @@ Public Class FormTests
     <Fact>
     Public Sub ExportWithAnEmptyRequiredFieldOnlySavesTheSettings()
         Dim form As Abiex.Form1 = ShowForm()
-        Export(form, "")
+        Assert.Null(Export(form, ""))
         Assert.False(File.Exists(form.ruta_exportacion.Text))
         Assert.False(File.Exists(Path.Combine(Folder, "servidor.php")))
+        Assert.Empty(Directory.GetFiles(Ftp.Folder))
+    End Sub
+
+    ' A failed step stops the export before anything more is uploaded, and a message box says so.
+    <Fact>
+    Public Sub ExportThatFailsSaysSoAndUploadsNothingMore()
+        Dim form As Abiex.Form1 = ShowForm()
+        ' The FTP server refuses the password.
+        form.passwordftp.Text = "mala"
+        Assert.Equal(form.version_abiex, Export(form, "clave"))
+        Assert.Empty(Directory.GetFiles(Ftp.Folder))
+        ' The database is not where the settings say, so the CSV cannot be made.
+        form.passwordftp.Text = FtpServer.Password
+        File.Move(Database, Database & ".lejos")
+        Try
+            Assert.Equal(form.version_abiex, Export(form, "clave"))
+        Finally
+            File.Move(Database & ".lejos", Database)
+        End Try
         Assert.Empty(Directory.GetFiles(Ftp.Folder))
     End Sub
 End Class
