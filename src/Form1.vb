@@ -188,7 +188,7 @@ Public Class Form1
     ''' <summary>
     ''' This handler is wired to Button3 and picks the CSV path.
     ''' </summary>
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim dlg As New SaveFileDialog
         Dim ruta_csv As String
         ' GetValue returns its "" default only when the key exists, so the key is created first.
@@ -212,7 +212,7 @@ Public Class Form1
     ''' <summary>
     ''' This handler is wired to Button4 and picks the .mdb file.
     ''' </summary>
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim dlg As New OpenFileDialog
 
         Dim ruta_mdb As String
